@@ -36,9 +36,9 @@ Module CP210x
     ''' </summary>
     Declare Function CP210xRT_ReadLatch Lib "CP210xRuntime.dll" (ByVal Handle As UInt16, ByRef Latch As UInt16) As Integer
     ''' <summary>
-    ''' Mask and latch are single bytes here, so only GPIO_0 to GPIO_7 (&amp;H1 to &amp;H80) fit.
+    ''' Mask and latch are 16 bits, like the latch read back, so any of GPIO_0 to GPIO_15 fits.
     ''' </summary>
-    Declare Function CP210xRT_WriteLatch Lib "CP210xRuntime.dll" (ByVal Handle As Integer, ByVal lpbMask As Byte, ByVal lpbLatch As Byte) As Integer
+    Declare Function CP210xRT_WriteLatch Lib "CP210xRuntime.dll" (ByVal Handle As Integer, ByVal lpbMask As UInt16, ByVal lpbLatch As UInt16) As Integer
     Declare Function CP210xRT_GetPartNumber Lib "CP210xRuntime.dll" (ByVal Handle As UInt16, ByRef lpbPartNum As Byte) As Integer
 
     ' #defines use bytes to represent each value.
@@ -82,6 +82,6 @@ Module CP210x
     ''' </summary>
     Declare Function CP210xRT_GetDeviceSerialNumber Lib "CP210xRuntime.dll" (ByVal cyHandle As UInt16, <MarshalAs(UnmanagedType.VBByRefStr)> ByRef lpSerialNumber As String, ByRef lpbLength As Byte, ByVal bConvertToASCII As Boolean) As Integer
     Declare Function CP210xRT_GetDeviceProductString Lib "CP210xRuntime.dll" (ByVal cyHandle As UInt16, <MarshalAs(UnmanagedType.VBByRefStr)> ByRef lpProduct As String, ByRef lpbLength As Byte, ByVal bConvertToASCII As Boolean) As Integer
-    Declare Function CP210xRT_GetDeviceInterfaceString Lib "CP210xRuntime.dll" (ByVal cyHandle As UInt16, ByRef lpInterfacenumber As Byte, <MarshalAs(UnmanagedType.AnsiBStr)> ByRef lpInterfaceString As String, ByRef lpbLength As Byte, ByVal bConvertToASCII As Boolean) As Integer
+    Declare Function CP210xRT_GetDeviceInterfaceString Lib "CP210xRuntime.dll" (ByVal cyHandle As UInt16, ByRef lpInterfacenumber As Byte, <MarshalAs(UnmanagedType.VBByRefStr)> ByRef lpInterfaceString As String, ByRef lpbLength As Byte, ByVal bConvertToASCII As Boolean) As Integer
 
 End Module

@@ -67,7 +67,9 @@ Public Class Principal
                 ' &HC0000000, the same as Or, because the two bits do not overlap.
                 hUSBDevice = CreateFile(nomDriver, GENERIC_READ + GENERIC_WRITE, 0, 0, OPEN_EXISTING, FILE_ATTRIBUTE_NORMAL + FILE_FLAG_OVERLAPPED, 0)
                 'Read the board
-                CP210x.CP210xRT_ReadLatch(hUSBDevice, EtatGPIO)
+                If hUSBDevice = -1 OrElse CP210x.CP210xRT_ReadLatch(hUSBDevice, EtatGPIO) <> CP210x.CP210x_SUCCESS Then
+                    MessageBox.Show("Cannot read the Relay Card", "Error")
+                End If
                 CloseHandle(hUSBDevice)
 
 
@@ -133,6 +135,7 @@ Public Class Principal
     Private Sub List_All_Connected_Cp2108()
         Dim serialized As String = Space(50)
         Dim ComboLearning As String
+        Dim previous As String = Me.lstRelais.Text
 
         Try
             'We empty the list
@@ -176,8 +179,8 @@ Public Class Principal
                                     "Cannot connect to Relayboard", MessageBoxButtons.OK, _
                                     MessageBoxIcon.Warning)
             Else
-                'without error, we select the fist element of the list
-                Me.lstRelais.SelectedIndex = 0
+                'without error, we select the port selected before, else the first element of the list
+                Me.lstRelais.SelectedIndex = Math.Max(0, Me.lstRelais.Items.IndexOf(previous))
             End If
 
 
@@ -307,8 +310,7 @@ Public Class Principal
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub lstRelais_Click(ByVal sender As Object, ByVal e As EventArgs) Handles lstRelais.Click
-        ' Each click rebuilds the list and reselects the first port, so an earlier choice of port
-        ' is replaced.
+        ' Each click rebuilds the list and keeps the port chosen before while it is still listed.
         List_All_Connected_Cp2108()
     End Sub
 #End Region

@@ -118,7 +118,7 @@ int CP210xRT_ReadLatch(uint16_t Handle, uint16_t *Latch)
     return CP210x_SUCCESS;
 }
 
-int CP210xRT_WriteLatch(int Handle, uint8_t lpbMask, uint8_t lpbLatch)
+int CP210xRT_WriteLatch(int Handle, uint16_t lpbMask, uint16_t lpbLatch)
 {
     struct port *p = port_of(Handle);
     if (!p || !p->board)
