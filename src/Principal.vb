@@ -133,8 +133,7 @@ Public Class Principal
 
 #Region "Public Sub List_All_Cp2108"
     Private Sub List_All_Connected_Cp2108()
-        Dim serialized As String = Space(50)
-        Dim ComboLearning As String
+        Dim nomDriver As String
         Dim previous As String = Me.lstRelais.Text
 
         Try
@@ -144,9 +143,9 @@ Public Class Principal
             'For every single port we detected in windows
             For Each sp As String In SerialPort.GetPortNames()
                 'we check if it is rtelrenor port
-                ComboLearning = "\\.\" + sp
+                nomDriver = "\\.\" + sp
                 ' The "\\.\" device prefix lets CreateFile open ports numbered above COM9 as well.
-                hUSBDevice = CreateFile(ComboLearning, GENERIC_READ + GENERIC_WRITE, 0, 0, OPEN_EXISTING, FILE_ATTRIBUTE_NORMAL + FILE_FLAG_OVERLAPPED, 0)
+                hUSBDevice = CreateFile(nomDriver, GENERIC_READ + GENERIC_WRITE, 0, 0, OPEN_EXISTING, FILE_ATTRIBUTE_NORMAL + FILE_FLAG_OVERLAPPED, 0)
                 Dim ErreurRetour As UInt32
                 Dim Valeur As Byte
 
@@ -332,7 +331,7 @@ Public Class Principal
     ' Read the USB serial number
     Private Sub Button_Readserialnumber_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Readserialnumber.Click
         Dim Valeur As Byte
-        Dim serialized As String = Space(50)
+        Dim serialNumber As String = Space(50)
 
         Try
             If Me.lstRelais.SelectedItem <> "" Then
@@ -340,8 +339,8 @@ Public Class Principal
                 hUSBDevice = CreateFile(nomDriver, GENERIC_READ + GENERIC_WRITE, 0, 0, OPEN_EXISTING, FILE_ATTRIBUTE_NORMAL + FILE_FLAG_OVERLAPPED, 0)
                 ' The string starts as 50 spaces. It is shown as it comes back, without using the
                 ' length returned in Valeur.
-                CP210x.CP210xRT_GetDeviceSerialNumber(hUSBDevice, serialized, Valeur, True)
-                txt_serial.Text = serialized
+                CP210x.CP210xRT_GetDeviceSerialNumber(hUSBDevice, serialNumber, Valeur, True)
+                txt_serial.Text = serialNumber
                 CloseHandle(hUSBDevice)
             End If
         Catch ex As Exception
@@ -354,14 +353,14 @@ Public Class Principal
     ' Read the USB product string
     Private Sub Button_Read_Productstring_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Read_Productstring.Click
         Dim Valeur As Byte
-        Dim productedstring As String = Space(50)
+        Dim productString As String = Space(50)
 
         Try
             If Me.lstRelais.SelectedItem <> "" Then
                 Dim nomDriver As String = "\\.\" + Me.lstRelais.SelectedItem
                 hUSBDevice = CreateFile(nomDriver, GENERIC_READ + GENERIC_WRITE, 0, 0, OPEN_EXISTING, FILE_ATTRIBUTE_NORMAL + FILE_FLAG_OVERLAPPED, 0)
-                CP210x.CP210xRT_GetDeviceProductString(hUSBDevice, productedstring, Valeur, True)
-                txt_product.Text = productedstring
+                CP210x.CP210xRT_GetDeviceProductString(hUSBDevice, productString, Valeur, True)
+                txt_product.Text = productString
                 CloseHandle(hUSBDevice)
             End If
         Catch ex As Exception
