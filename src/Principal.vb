@@ -73,40 +73,38 @@ Public Class Principal
                 CloseHandle(hUSBDevice)
 
 
-                Dim GPIOstatus As UInt16 = &HFFFF And EtatGPIO
-
                 ' Contacts are read back on latch bits 8-15, while paths are written on bits 0-7.
                 ' Position n is bit 7+n, so Position 3 is &H400.
-                If GPIOstatus And &H100 Then 'gpio8
+                If EtatGPIO And CP210x.LatchValues.CP210x_GPIO_8 Then 'gpio8
                     Me.chkStat1.Checked = True 'Position1 on
                 End If
 
-                If GPIOstatus And &H200 Then 'gpio9
+                If EtatGPIO And CP210x.LatchValues.CP210x_GPIO_9 Then 'gpio9
                     Me.chkStat2.Checked = True 'Position2 on
                 End If
 
-                If GPIOstatus And &H400 Then 'gpio10
+                If EtatGPIO And CP210x.LatchValues.CP210x_GPIO_10 Then 'gpio10
                     Me.chkStat3.Checked = True 'Position3 on
                 End If
 
-                If GPIOstatus And &H800 Then 'gpio11
+                If EtatGPIO And CP210x.LatchValues.CP210x_GPIO_11 Then 'gpio11
                     Me.chkStat4.Checked = True 'Position4 on
                 End If
 
 
-                If GPIOstatus And &H1000 Then 'gpio12
+                If EtatGPIO And CP210x.LatchValues.CP210x_GPIO_12 Then 'gpio12
                     Me.chkStat5.Checked = True 'Position5 on
                 End If
 
-                If GPIOstatus And &H2000 Then 'gpio13
+                If EtatGPIO And CP210x.LatchValues.CP210x_GPIO_13 Then 'gpio13
                     Me.chkStat6.Checked = True 'Position6 on
                 End If
 
-                If GPIOstatus And &H4000 Then 'gpio14
+                If EtatGPIO And CP210x.LatchValues.CP210x_GPIO_14 Then 'gpio14
                     Me.chkStat7.Checked = True 'Position7 on
                 End If
 
-                If GPIOstatus And &H8000 Then 'gpio15
+                If EtatGPIO And CP210x.LatchValues.CP210x_GPIO_15 Then 'gpio15
                     Me.chkStat8.Checked = True 'Position8 on
                 End If
             Else
@@ -157,8 +155,8 @@ Public Class Principal
 
                     ' Only ports whose part number query returns 0 and reports 8 are added to the
                     ' list.
-                    If ErreurRetour = 0 Then
-                        If Valeur = 8 Then
+                    If ErreurRetour = CP210x.CP210x_SUCCESS Then
+                        If Valeur = CP210x.CP210x_CP2108_VERSION Then
                             Me.lstRelais.Items.Add(sp)
                         End If
                     End If
@@ -203,28 +201,28 @@ Public Class Principal
             ' If no path is checked, EtatGPIO stays 0. After the inversion it becomes &HFF, the
             ' same value Aucune_Click writes.
             If Me.GPIO0.Checked = True Then 'RF port 1
-                EtatGPIO = EtatGPIO Or &H1
+                EtatGPIO = EtatGPIO Or CP210x.LatchValues.CP210x_GPIO_0
             End If
             If Me.GPIO1.Checked = True Then  'RF port 2
-                EtatGPIO = EtatGPIO Or &H2
+                EtatGPIO = EtatGPIO Or CP210x.LatchValues.CP210x_GPIO_1
             End If
             If Me.GPIO2.Checked = True Then   'RF port 3
-                EtatGPIO = EtatGPIO Or &H4
+                EtatGPIO = EtatGPIO Or CP210x.LatchValues.CP210x_GPIO_2
             End If
             If Me.GPIO3.Checked = True Then   'RF PORT 4
-                EtatGPIO = EtatGPIO Or &H8
+                EtatGPIO = EtatGPIO Or CP210x.LatchValues.CP210x_GPIO_3
             End If
             If Me.GPIO4.Checked = True Then  'RF PORT 5
-                EtatGPIO = EtatGPIO Or &H10
+                EtatGPIO = EtatGPIO Or CP210x.LatchValues.CP210x_GPIO_4
             End If
             If Me.GPIO5.Checked = True Then   'RF PORT 6
-                EtatGPIO = EtatGPIO Or &H20
+                EtatGPIO = EtatGPIO Or CP210x.LatchValues.CP210x_GPIO_5
             End If
             If Me.GPIO6.Checked = True Then    'RF PORT 7
-                EtatGPIO = EtatGPIO Or &H40
+                EtatGPIO = EtatGPIO Or CP210x.LatchValues.CP210x_GPIO_6
             End If
             If Me.GPIO7.Checked = True Then   'RF PORT 8
-                EtatGPIO = EtatGPIO Or &H80
+                EtatGPIO = EtatGPIO Or CP210x.LatchValues.CP210x_GPIO_7
             End If
 
             'The switch is create with not msb gate (75499NS)
