@@ -40,7 +40,7 @@ Public Class Principal
 
 
 
-#Region "Public Sub Lecture_Etat_Relais"
+#Region "Private Sub Read_Status"
     ''' <summary>
     ''' Read status of board
     ''' </summary>
@@ -117,7 +117,7 @@ Public Class Principal
     End Sub
 #End Region
 
-#Region "Public Sub Principal_Load"
+#Region "Private Sub Principal_Load"
     ''' <summary>
     ''' The list must be filled first, because Read_Status needs a selected port. Setting
     ''' SelectedIndex to 0 already triggers one read through SelectedIndexChanged.
@@ -129,7 +129,7 @@ Public Class Principal
     End Sub
 #End Region
 
-#Region "Public Sub List_All_Cp2108"
+#Region "Private Sub List_All_Connected_Cp2108"
     Private Sub List_All_Connected_Cp2108()
         Dim nomDriver As String
         Dim previous As String = Me.lstRelais.Text
@@ -188,7 +188,7 @@ Public Class Principal
     End Sub
 #End Region
 
-#Region "Public Sub Modification_Etat_relais()"
+#Region "Private Sub change_status()"
     ''' <summary>
     ''' To modify the position of the PCB
     ''' </summary>
@@ -269,7 +269,7 @@ Public Class Principal
     End Sub
 #End Region
 
-#Region "Event Private Sub StatusOFF_Click"
+#Region "Event Private Sub Aucune_Click"
 
     ''' <summary>
     ''' when we make a click, the status off 
